@@ -39,6 +39,9 @@ Public Class frmMainTests
         End Using
         Using form As New frmMain
             form.Show()
+            Using plain As New Form
+                Assert.NotSame(plain.Icon, form.Icon)
+            End Using
             Assert.Same(form.MainMenu, form.Menu)
             Assert.Equal({form.mnuFile, form.mnuHelp}, form.Menu.MenuItems.Cast(Of MenuItem)())
             Assert.Equal("MD5ハッシュ計算対象ファイルを画面にドラッグ&&ドロップしてください", form.lblTitle.Text)

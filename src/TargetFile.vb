@@ -63,8 +63,12 @@ Private Function CalcMD5() As String
     br.BaseStream.Seek(0, SeekOrigin.Begin)
     ' The whole file is read into memory; Convert.ToInt32 throws OverflowException for files
     ' over Int32.MaxValue bytes.
-    Dim arByte As Byte() = br.ReadBytes(System.Convert.ToInt32((br.BaseStream.Length)))
-    br.Close()
+    Dim arByte As Byte()
+    Try
+        arByte = br.ReadBytes(System.Convert.ToInt32((br.BaseStream.Length)))
+    Finally
+        br.Close()
+    End Try
 
     Dim md5 As New System.Security.Cryptography.MD5CryptoServiceProvider()
     Dim code As Byte() = md5.ComputeHash(arByte)

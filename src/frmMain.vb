@@ -19,8 +19,8 @@ Public Class frmMain
 
 		Try
 			If Environment.GetCommandLineArgs.Length > 1 Then
-				If File.GetAttributes(Environment.GetCommandLineArgs(1)) = _
-					FileAttributes.Directory Then
+				If (File.GetAttributes(Environment.GetCommandLineArgs(1)) And _
+					FileAttributes.Directory) = FileAttributes.Directory Then
 					MessageBox.Show("フォルダは計算対象外です。", "YBMD5")
 				Else
 					calcMD5(Environment.GetCommandLineArgs(1))
@@ -78,10 +78,10 @@ Public Class frmMain
 				DataFormats.FileDrop, False) = bAllowMultiple Then
 
 				'フォルダは計算対象外とする
-				If File.GetAttributes( _
+				If (File.GetAttributes( _
 					CType(e.Data.GetData( _
-					DataFormats.FileDrop), String())(0)) = _
-					FileAttributes.Directory Then
+					DataFormats.FileDrop), String())(0)) And _
+					FileAttributes.Directory) = FileAttributes.Directory Then
 					MessageBox.Show("フォルダは計算対象外です。", "YBMD5")
 				Else
 					' Only the first dropped path is hashed. The rest are ignored.
@@ -150,6 +150,7 @@ Public Class frmMain
 				Height = SecondCalFormHeight
 				lblCompResult.Top = SecondCalCompResultTop
 			Else
+				m_File2 = Nothing
 				Height = 122
 				lblCompResult.Top = FirstCalCompResultTop
 			End If
@@ -166,8 +167,8 @@ Public Class frmMain
 
 			lblFile1Result.Text = "MD5(" & mytgtfile.FileName & ") = " & mytgtfile.MD5
 
-			' Set only after the hash line is built, so an exception before here leaves m_File1 on
-			' the previous file.
+			' Set only after the hash line is built. An exception before here clears m_File1 in the
+			' Catch, so the next file starts without a comparison, as the first file does.
 			m_File1 = mytgtfile
 
 			If Not m_File2 Is Nothing Then
@@ -190,6 +191,7 @@ Public Class frmMain
 			lblCompResult.ForeColor = Color.Red
 			lblCompResult.Font = New Font(Font, FontStyle.Bold)
 			lblCompResult.Text = ex.Message
+			m_File1 = Nothing
 			' MD5算出に失敗しました。といったエラー処理
 		Finally
 			mytgtfile = Nothing
@@ -220,9 +222,10 @@ Public Class frmMain
 	Private Sub mnuVersionInfo_Click( _
 		ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuVersionInfo.Click
 
-		Dim tgtForm As New frmVersionInfo
-		AddOwnedForm(tgtForm)
-		tgtForm.ShowDialog()
+		Using tgtForm As New frmVersionInfo
+			AddOwnedForm(tgtForm)
+			tgtForm.ShowDialog()
+		End Using
 	End Sub
 
     Private Sub lblFile1Result_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblFile1Result.DoubleClick

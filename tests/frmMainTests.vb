@@ -87,10 +87,15 @@ Public Class frmMainTests
         Dim expected As Exception = Record.Exception(Sub() File.OpenRead(link))
         Assert.NotNull(expected)
         Using form As New DropTarget
+            form.Drop(WriteFile("a.txt", "hello" & vbLf))
             form.Drop(link)
             Assert.Equal(expected.Message, form.lblCompResult.Text)
             Assert.Equal(Color.Red, form.lblCompResult.ForeColor)
             Assert.True(form.lblCompResult.Font.Bold)
+
+            ' The failed file is not compared with the next one, nor is the file before it.
+            form.Drop(WriteFile("copy.txt", "hello" & vbLf))
+            Assert.Equal("", form.lblCompResult.Text)
         End Using
     End Sub
 

@@ -65,7 +65,7 @@ Private Function CalcMD5() As String
     ' over Int32.MaxValue bytes.
     Dim arByte As Byte()
     Try
-        arByte = br.ReadBytes(System.Convert.ToInt32((br.BaseStream.Length)))
+        arByte = br.ReadBytes(System.Convert.ToInt32(br.BaseStream.Length))
     Finally
         br.Close()
     End Try
@@ -75,7 +75,7 @@ Private Function CalcMD5() As String
     Dim tmpStr As New System.Text.StringBuilder()
 
     Dim i As Integer
-    For i = 0 To CInt(code.Length - 1)
+    For i = 0 To code.Length - 1
         ' Hex gives uppercase digits without a leading zero, so byte 10 becomes "A", padded to
         ' "0A"; 16 bytes yield 32 characters.
         tmpStr.Append(Hex(code(i)).PadLeft(2, "0"))

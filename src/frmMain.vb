@@ -68,14 +68,12 @@ Public Class frmMain
 		ByVal sender As Object, _
 		ByVal e As System.Windows.Forms.DragEventArgs) Handles MyBase.DragDrop
 
-		'True（一部＋複数）かFalse（完全一致＋単一）か
-		'と指定できるらしい
-		Dim bAllowMultiple As Boolean = True
-
 		Try
 			'ファイルがドロップされたものかどうか
+			'True（一部＋複数）かFalse（完全一致＋単一）か
+			'と指定できるらしい
 			If e.Data.GetDataPresent( _
-				DataFormats.FileDrop, False) = bAllowMultiple Then
+				DataFormats.FileDrop, False) Then
 
 				'フォルダは計算対象外とする
 				If (File.GetAttributes( _
@@ -145,7 +143,6 @@ Public Class frmMain
 			lblFile1Result.Text = ""
 
 			If Not m_File1 Is Nothing Then
-				m_File2 = Nothing
 				m_File2 = m_File1
 				Height = SecondCalFormHeight
 				lblCompResult.Top = SecondCalCompResultTop
